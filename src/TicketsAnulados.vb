@@ -1,0 +1,150 @@
+Imports PlayLot.Conexion
+Imports MySql.Data
+Imports MySql.Data.MySqlClient
+Imports System.Drawing.Printing
+Public Class TicketsAnulados
+    Private Sub TicketsAnulados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            Dim RPTloterias As Object = Nothing
+            RPTloterias = ApiService.getLoteriasActivasByUser(login.idUsuario)
+            If Not RPTloterias Is Nothing Then
+                Dim all As New List(Of LoteriasDB)
+                Dim allOpt As New LoteriasDB
+                allOpt.id = 0
+                allOpt.nombre = "Todos"
+                all.Add(allOpt)
+                For Each x In RPTloterias
+                    Dim i As New LoteriasDB
+                    i.id = x("id")
+                    i.nombre = x("nombre")
+                    all.Add(i)
+                Next
+                listLoterias.DataSource = all
+                listLoterias.DisplayMember = "nombre"
+                listLoterias.ValueMember = "id"
+            End If
+            BunifuDatepicker1.Value = Now()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
+        End Try
+        ' This is outside the Try, so the cursor is restored after an error too.
+        Cursor.Current = Cursors.Default
+    End Sub
+
+    Private Sub BunifuImageButton1_Click(sender As Object, e As EventArgs) Handles BunifuImageButton1.Click
+        Try
+            ' Rows are cleared first so each search replaces the previous list.
+            BunifuCustomDataGrid1.Rows.Clear()
+            Dim totalTrs As Decimal
+            Dim totalTrsD As Decimal
+            Dim rptTickes As Object = Nothing
+            rptTickes = ApiService.rptTicketsAnulados(CInt(listLoterias.SelectedValue), CInt(listSorteos.SelectedValue), BunifuDatepicker1.Value.ToString("yyyy-MM-dd"))
+            If Not rptTickes Is Nothing Then
+                ' An empty msg means success; any other text is shown as no results.
+                If rptTickes("msg") = "" Then
+                    For Each row In rptTickes("data")
+                        Dim estatus As String = ""
+                        Dim est As String = ""
+                        If est <> row("id").ToString() Then
+                            ' Status codes from the report; any unlisted code shows as "No
+                            ' Definido".
+                            Select Case CInt(row("estatus"))
+                                Case 0
+                                    estatus = "ANULADO"
+                                Case 1
+                                    estatus = "Activo"
+                                Case 2
+                                    estatus = "Ganador"
+                                Case 3
+                                    estatus = "Pagado"
+                                Case Else
+                                    estatus = "No Definido"
+                            End Select
+                            ' The hidden id column is kept for the double-click lookup. The
+                            ' amounts use My.Settings.decimales digits, so with "2" the value
+                            ' 1234.5 shows as "1,234.50" (separators follow the culture).
+                            BunifuCustomDataGrid1.Rows.Add(row("id"), row("numero"), CDec(row("monto")).ToString("N" + My.Settings.decimales), CDec(row("montoD")).ToString("N" + My.Settings.decimales), estatus)
+                        End If
+                        est = row("id").ToString()
+                        totalTrs = totalTrs + CDec(row("monto")).ToString("N" + My.Settings.decimales)
+                        totalTrsD = totalTrsD + CDec(row("montoD")).ToString("N" + My.Settings.decimales)
+
+                    Next
+                Else
+                    MsgBox("No se encontraron resultados", MsgBoxStyle.Exclamation, "Mensaje del Sistema")
+                    BunifuCustomLabel2.Text = "0"
+                    BunifuCustomLabel4.Text = "0"
+                End If
+                BunifuCustomLabel2.Text = totalTrs.ToString("N" + My.Settings.decimales)
+                BunifuCustomLabel4.Text = totalTrsD.ToString("N" + My.Settings.decimales)
+            Else
+                MsgBox("No se encontraron resultados", MsgBoxStyle.Exclamation, "Mensaje del Sistema")
+                BunifuCustomLabel2.Text = "0"
+                BunifuCustomLabel4.Text = "0"
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
+            BunifuCustomLabel2.Text = "0"
+        End Try
+    End Sub
+
+    Private Sub loterias_onItemSelected(sender As Object, e As EventArgs) Handles listLoterias.SelectedIndexChanged
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            ' Binding the list can raise SelectedIndexChanged before ValueMember is set, while
+            ' SelectedValue is still the LoteriasDB object; this check skips those calls.
+            If IsNumeric(listLoterias.SelectedValue) Then
+                Dim sort As Object
+                ' Draws are fetched with idUserAdmin, while lotteries use idUsuario.
+                sort = ApiService.getSorteosActivos(CInt(listLoterias.SelectedValue), login.idUserAdmin)
+                If Not sort Is Nothing Then
+                    Dim allSoteos As New List(Of SorteosDB)
+                    Dim allSort As New SorteosDB
+                    allSort.id = 0
+                    allSort.mostrar = "Todos"
+                    allSoteos.Add(allSort)
+                    For Each row In sort
+                        Dim s As New SorteosDB
+                        s.id = row("id")
+                        s.mostrar = row("mostrar")
+                        allSoteos.Add(s)
+                    Next
+                    listSorteos.DataSource = allSoteos
+                    listSorteos.DisplayMember = "mostrar"
+                    listSorteos.ValueMember = "id"
+                Else
+                    MsgBox("No hubo comunicacion con el servidor, por favor intente de nuevo", MsgBoxStyle.Exclamation, "Mensaje del Sistema")
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
+        End Try
+        Cursor.Current = Cursors.Default
+    End Sub
+
+    Private Sub BunifuImageButton2_Click(sender As Object, e As EventArgs) Handles BunifuImageButton2.Click
+        Me.Close()
+    End Sub
+
+    Private Sub BunifuCustomDataGrid1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles BunifuCustomDataGrid1.CellDoubleClick
+        ' Cell 0 is the hidden id column, which holds the ticket id.
+        DetalleTicket.ticket = CInt(BunifuCustomDataGrid1.CurrentRow.Cells(0).Value)
+        DetalleTicket.ShowDialog()
+    End Sub
+
+    ' Imprimir
+
+    Private Sub BunifuImageButton3_Click(sender As Object, e As EventArgs) Handles BunifuImageButton3.Click
+        ' This prints to the default printer without a dialog.
+        PrintDocument1.Print()
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Try
+        Catch ex As MySqlException
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
+            If Con.State = ConnectionState.Open Then Con.Close()
+        End Try
+    End Sub
+End Class
