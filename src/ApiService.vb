@@ -8,7 +8,7 @@ Module ApiService
     Dim Request As HttpWebRequest
     Dim Response As HttpWebResponse
 
-    Dim server As String = "203.0.113.10"
+    Dim server As String = My.Settings.servidor
     Dim serial As String = My.Settings.basedatos
     Dim carpeta As String = ""
     Dim servidor As String = "http://" + server + carpeta

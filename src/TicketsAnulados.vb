@@ -14,7 +14,7 @@ Public Class TicketsAnulados
                 allOpt.id = 0
                 allOpt.nombre = "Todos"
                 all.Add(allOpt)
-                For Each x In RPTloterias
+                For Each x As Object In RPTloterias
                     Dim i As New LoteriasDB
                     i.id = x("id")
                     i.nombre = x("nombre")
@@ -142,6 +142,19 @@ Public Class TicketsAnulados
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
+            Dim fuente As Font = New Font("Arial", 8)
+            Dim fuenteTitulo As Font = New Font("Arial", 8, FontStyle.Bold)
+            Dim y As Integer = 60
+
+            e.Graphics.DrawString("Listado de Tickets Anulados " & BunifuDatepicker1.Value.ToString("dd/MM/yyyy"), fuenteTitulo, Brushes.Black, New Rectangle(1, 1, 200, 20))
+            e.Graphics.DrawString("Ticket       Monto       Estatus", fuenteTitulo, Brushes.Black, New Rectangle(1, 40, 200, 20))
+            For i As Integer = 0 To BunifuCustomDataGrid1.Rows.Count - 1
+                ' Cells 1, 2 and 4 are ticket, amount in Bs. and status, one row every 22 units.
+                e.Graphics.DrawString(BunifuCustomDataGrid1.Rows(i).Cells(1).Value & "   " & BunifuCustomDataGrid1.Rows(i).Cells(2).Value & "  " & BunifuCustomDataGrid1.Rows(i).Cells(4).Value, fuente, Brushes.Black, New Rectangle(1, y, 200, 20))
+                y += 22
+            Next
+            e.Graphics.DrawString("Fecha: " & Convert.ToDateTime(Principal.hora.Text).ToShortDateString, fuenteTitulo, Brushes.Black, New Rectangle(1, y, 200, 20))
+            e.Graphics.DrawString("Hora: " & Convert.ToDateTime(Principal.hora.Text), fuenteTitulo, Brushes.Black, New Rectangle(1, y + 22, 200, 20))
         Catch ex As MySqlException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
             If Con.State = ConnectionState.Open Then Con.Close()

@@ -107,7 +107,7 @@ Public Class login
 
     Private Sub BunifuImageButton3_Click(sender As Object, e As EventArgs) Handles BunifuImageButton3.Click
         Me.Hide()
-        Activador.Show()
+        Configuracion.Show()
     End Sub
 
     Private Sub BunifuImageButton4_Click(sender As Object, e As EventArgs) Handles BunifuImageButton4.Click

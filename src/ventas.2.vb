@@ -35,8 +35,7 @@ Partial Public Class ventas
     End Sub
 
     Sub cargarSorteos()
-
-
+        Principal.cargarSorteos()
     End Sub
 
     Private Sub label_Click(sender As Object, e As EventArgs)

@@ -16,8 +16,8 @@ Partial Public Class ventas
                             If b.Checked = True Then
                                 seleccionado = True
                                 ' The checkbox name must hold at least five "+"-separated parts: 0
-                                ' is passed through to the row, 1 is the lottery name, 2 the
-                                ' closing time as HH:mm, 3 the lottery id and 4 a second name.
+                                ' is the draw id, 1 the draw's label, 2 its closing time as HH:mm,
+                                ' 3 the lottery id and 4 the lottery name.
                                 ' With fewer parts the index fails and the Catch below shows the
                                 ' error.
                                 Dim recortado() As String = b.Name.ToString.Split("+")
@@ -31,7 +31,7 @@ Partial Public Class ventas
                                     Dim premio As PremiosDB
 
                                     ani = Principal.listAnimalitosActivos.FirstOrDefault(Function(a) a.loteria_id = recortado(3) And a.id.ToString = txtNumero.Text)
-                                    loteria = Principal.listloteriasActivas.FirstOrDefault(Function(l) l.nombre = recortado(1))
+                                    loteria = Principal.listloteriasActivas.FirstOrDefault(Function(l) l.nombre = recortado(4))
                                     ' The lottery name from the checkbox must exist in
                                     ' listloteriasActivas. Otherwise loteria.premios throws and
                                     ' the Catch reports it.

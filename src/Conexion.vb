@@ -1,0 +1,5 @@
+Imports MySql.Data.MySqlClient
+
+Module Conexion
+    Public Con As New MySqlConnection(My.Settings.conexion)
+End Module

@@ -1,0 +1,4 @@
+Public Class ConfiguracionDB
+    Property msg As Integer
+    Property imagen As Integer
+End Class
