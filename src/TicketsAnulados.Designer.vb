@@ -57,6 +57,10 @@ Partial Class TicketsAnulados
         CType(Me.BunifuImageButton1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
+        'PrintDocument1
+        '
+        Me.PrintDocument1.PrintController = New PlayLot.ControladorImpresion()
+        '
         'Panel3
         '
         Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(102, Byte), Integer), CType(CType(204, Byte), Integer))

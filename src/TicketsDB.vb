@@ -10,7 +10,7 @@ Public Class TicketsDB
     Property pagado As Integer
     Property serial As Integer
     Property dolar As Integer
-    Property tasa As Integer
+    Property tasa As Decimal
     Property tripleta As Integer
     Property created_at As Date
     Property updated_at As Date

@@ -240,8 +240,8 @@ Partial Public Class ventas
             If configura.msg = 1 Then
 
                 MsgBox("Ticket Guardado Correctamente" + vbCr +
-                   "Ticket Nº: " + respose("numero").ToString + vbCr +
-                   "Serial: " + respose("serial").ToString, MsgBoxStyle.Information, "Mensaje del Sistema")
+                   "Ticket Nº: " + respose(0)("ticket").ToString + vbCr +
+                   "Serial: " + respose(0)("serial").ToString, MsgBoxStyle.Information, "Mensaje del Sistema")
             End If
 
         Catch ex As MySql.Data.MySqlClient.MySqlException

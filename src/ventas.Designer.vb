@@ -81,6 +81,22 @@ Partial Class ventas
         CType(Me.BunifuCustomDataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
+        'PrintDocument1
+        '
+        Me.PrintDocument1.PrintController = New PlayLot.ControladorImpresion()
+        '
+        'PrintDocument2
+        '
+        Me.PrintDocument2.PrintController = New PlayLot.ControladorImpresion()
+        '
+        'PrintDocument3
+        '
+        Me.PrintDocument3.PrintController = New PlayLot.ControladorImpresion()
+        '
+        'PrintDocument4
+        '
+        Me.PrintDocument4.PrintController = New PlayLot.ControladorImpresion()
+        '
         'BunifuElipse1
         '
         Me.BunifuElipse1.ElipseRadius = 5

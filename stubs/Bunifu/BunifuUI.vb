@@ -5,13 +5,16 @@ Imports System.Drawing.Drawing2D
 
 Namespace Bunifu.Framework.UI
 
-    ''' <summary>A check box without caption that raises OnChange whenever Checked changes.</summary>
+    ''' <summary>
+    ''' A check box without caption that raises OnChange when the user toggles it; Checked set by the
+    ''' program raises nothing, so a handler may set it back.
+    ''' </summary>
     Public Class BunifuCheckbox
         Inherits CheckBox
         Public Event OnChange As EventHandler
 
-        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
-            MyBase.OnCheckedChanged(e)
+        Protected Overrides Sub OnClick(e As EventArgs)
+            MyBase.OnClick(e)
             RaiseEvent OnChange(Me, e)
         End Sub
     End Class
