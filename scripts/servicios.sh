@@ -9,7 +9,7 @@ BASE=$1 PUERTO=$2 HORA=${3:-}
 RAIZ=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
 export PLAYLOT_BD="server=127.0.0.1;port=3306;database=$BASE;user id=playlot;password=playlot;SslMode=None"
 
-mysqladmin ping >/dev/null 2>&1 || { service mariadb start >/dev/null || service mysql start >/dev/null; }
+mysqladmin ping >/dev/null 2>&1 || service mariadb start </dev/null >/dev/null 2>&1 || service mysql start </dev/null >/dev/null 2>&1
 mysql -e "CREATE DATABASE IF NOT EXISTS $BASE;
   CREATE USER IF NOT EXISTS 'playlot'@'localhost' IDENTIFIED BY 'playlot';
   CREATE USER IF NOT EXISTS 'playlot'@'127.0.0.1' IDENTIFIED BY 'playlot';
@@ -17,17 +17,19 @@ mysql -e "CREATE DATABASE IF NOT EXISTS $BASE;
 [ -n "$(mysql -N -e "SHOW TABLES LIKE 'users'" "$BASE")" ] || mysql "$BASE" < "$RAIZ/db/schema.sql"
 [ "$(mysql -N -e "SELECT COUNT(*) FROM users" "$BASE")" != 0 ] || mysql "$BASE" < "$RAIZ/stubs/datos.sql"
 
-lpstat -r >/dev/null 2>&1 || { cupsd; sleep 1; }
+lpstat -r >/dev/null 2>&1 || { cupsd </dev/null >/dev/null 2>&1; sleep 1; }
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
 lpadmin -d PDF
 
 if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:99
-  [ -e /tmp/.X11-unix/X99 ] || { Xvfb :99 -screen 0 1280x800x24 >/dev/null 2>&1 & sleep 1; }
+  # A second Xvfb on :99 leaves at once when one already serves it.
+  Xvfb :99 -screen 0 1280x800x24 </dev/null >/dev/null 2>&1 &
+  sleep 1
 fi
 
 if ! curl -s "http://127.0.0.1:$PUERTO/configuracion/hora/" >/dev/null; then
-  PLAYLOT_HORA=$HORA mono "$RAIZ/stubs/api/bin/Debug/net48/PlayLotApi.exe" "$PUERTO" >/tmp/playlot-api-$PUERTO.log 2>&1 &
+  PLAYLOT_HORA=$HORA mono "$RAIZ/stubs/api/bin/Debug/net48/PlayLotApi.exe" "$PUERTO" </dev/null >/tmp/playlot-api-$PUERTO.log 2>&1 &
   API_PID=$!
   for _ in $(seq 50); do curl -s "http://127.0.0.1:$PUERTO/configuracion/hora/" >/dev/null && break; sleep 0.2; done
 fi

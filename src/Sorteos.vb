@@ -8,17 +8,16 @@ Public Class Sorteos
                 loteria.nombre = l("nombre")
                 lista.Add(loteria)
             Next
-            listLoterias.DataSource = lista
             listLoterias.DisplayMember = "nombre"
             listLoterias.ValueMember = "id"
+            listLoterias.DataSource = lista
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
         End Try
     End Sub
 
     Private Sub listLoterias_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listLoterias.SelectedIndexChanged
-        ' Binding the list raises this event before ValueMember is set; those calls are skipped.
-        If IsNumeric(listLoterias.SelectedValue) Then
+        If listLoterias.SelectedValue IsNot Nothing Then
             Try
                 BunifuCustomDataGrid1.Rows.Clear()
                 For Each s In ApiService.getSorteos(CInt(listLoterias.SelectedValue))

@@ -11,15 +11,18 @@ Public Class Pantalla
     Public Shared ReadOnly Mensajes As New List(Of String)
     Public Shared ReadOnly Respuestas As New Queue(Of DialogResult)
     Private Shared ReadOnly dialogos As New Dictionary(Of Type, Action(Of Form))
+    Private Shared fallo As Exception
     Private Const Privado = BindingFlags.Instance Or BindingFlags.NonPublic
 
     ''' <summary>Sample data anew, this machine's settings, then the test's body.</summary>
     Public Shared Sub Ejecutar(cuerpo As Action)
-        Datos.Ejecutar(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "datos.sql")))
+        Datos.Ejecutar(File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(Pantalla).Assembly.Location), "datos.sql")))
         MySettings.Default.basedatos = "TAQ-0001"
         MySettings.Default.servidor = Environment.GetEnvironmentVariable("PLAYLOT_SERVIDOR")
         MySettings.Default.conexion = Datos.Conexion
-        Dim fallo As Exception = Nothing
+        ' The program's own configuration (App.config) raises the limit of connections to its backend.
+        Net.ServicePointManager.DefaultConnectionLimit = 100
+        fallo = Nothing
         Dim hilo As New Thread(Sub()
                                    Dim reloj As New Windows.Forms.Timer With {.Interval = 100}
                                    AddHandler reloj.Tick, AddressOf Revisar
@@ -27,13 +30,13 @@ Public Class Pantalla
                                    Try
                                        cuerpo()
                                    Catch ex As Exception
-                                       fallo = ex
+                                       fallo = If(fallo, ex)
                                    End Try
                                    reloj.Stop()
                                End Sub)
         hilo.SetApartmentState(ApartmentState.STA)
         hilo.Start()
-        If Not hilo.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("la prueba no terminó")
+        If Not hilo.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("la prueba no terminó: " & String.Join(" / ", Mensajes))
         If fallo IsNot Nothing Then ExceptionDispatchInfo.Capture(fallo).Throw()
     End Sub
 
@@ -47,7 +50,14 @@ Public Class Pantalla
                 ' Run from the dialog's own loop, so that the timer can answer the message boxes it opens.
                 Dim accion = dialogos(f.GetType())
                 dialogos.Remove(f.GetType())
-                f.BeginInvoke(Sub() accion(f))
+                f.BeginInvoke(Sub()
+                                  Try
+                                      accion(f)
+                                  Catch ex As Exception
+                                      fallo = If(fallo, ex)
+                                      f.Close()
+                                  End Try
+                              End Sub)
             End If
         Next
     End Sub

@@ -2,30 +2,40 @@ Imports Bunifu.Framework.UI
 Imports System.Diagnostics
 
 Public Class VentasPruebas
-    Private Shared ReadOnly Property v As ventas
+    Friend Shared ReadOnly Property v As ventas
         Get
             Return MyProject.Forms.ventas
         End Get
     End Property
 
     ''' <summary>Checks the draws whose label is given, in Principal's list.</summary>
-    Private Shared Sub Marcar(ParamArray sorteos() As String)
+    Friend Shared Sub Marcar(ParamArray sorteos() As String)
         For Each c In MyProject.Forms.Principal.FlowLayoutPanel1.Controls.Cast(Of Control)().SelectMany(Function(p) p.Controls.OfType(Of BunifuCheckbox)())
             If sorteos.Contains(c.Name.Split("+"c)(1)) Then c.Checked = True
         Next
     End Sub
 
     ''' <summary>Types a number and an amount, each closed with Enter, as the seller does.</summary>
-    Private Shared Sub Jugar(numero As String, monto As String)
+    Friend Shared Sub Jugar(numero As String, monto As String)
         v.txtNumero.Text = numero
         Pantalla.Tecla(v.txtNumero, ChrW(13))
         v.txtMonto.Text = monto
         Pantalla.Tecla(v.txtMonto, ChrW(13))
     End Sub
 
-    Private Shared Function Filas() As List(Of String)
+    Friend Shared Function Filas() As List(Of String)
         Return v.BunifuCustomDataGrid1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) String.Join("|", r.Cells(1).Value, r.Cells(3).Value, r.Cells(4).Value, r.Cells(7).Value, r.Cells(8).Value, r.Cells(9).Value, r.Cells(10).Value)).ToList()
     End Function
+
+    ''' <summary>Sells ticket 1 of caja1: the 05 for 10 and the 12 for 20 in Granja 1PM.</summary>
+    Friend Shared Sub VenderTicket()
+        Pantalla.Entrar()
+        Marcar("Granja 1PM")
+        Jugar("5", "10")
+        Jugar("12", "20")
+        Pantalla.Clic(v.BunifuImageButton3)
+        Pantalla.Mensajes.Clear()
+    End Sub
 
     <Fact>
     Public Sub UnaJugadaSeAgregaEnCadaSorteoMarcadoYSeSumaAlRepetirse()
@@ -257,12 +267,12 @@ Public Class VentasPruebas
 
     Private Shared ReadOnly Pdf As String = Environment.GetEnvironmentVariable("PLAYLOT_PDF")
 
-    Private Shared Function Pdfs() As Integer
+    Friend Shared Function Pdfs() As Integer
         Return If(Directory.Exists(Pdf), Directory.GetFiles(Pdf, "*.pdf").Length, 0)
     End Function
 
     ''' <summary>The text of the next ticket the PDF printer writes, once it is there.</summary>
-    Private Shared Function TextoDelTicket(antes As Integer) As String
+    Friend Shared Function TextoDelTicket(antes As Integer) As String
         For i = 1 To 100
             If Directory.Exists(Pdf) AndAlso Directory.GetFiles(Pdf, "*.pdf").Length > antes Then
                 Threading.Thread.Sleep(500)

@@ -1,0 +1,85 @@
+Imports PlayLot.Tests.VentasPruebas
+
+Public Class TraerAnularPruebas
+    ''' <summary>A ticket of caja1 sold today on the Granja 9AM, a draw already closed.</summary>
+    Private Shared Sub TicketDeUnSorteoCerrado(numero As Integer)
+        Datos.Ejecutar("INSERT INTO tickets (id, numero, estatus, users_id, total, serial, tasa, created_at) VALUES (@p0, @p0, 1, 2, 10, @p0, 36.50, CONCAT(CURDATE(), ' 08:30:00'))", numero)
+        Datos.Ejecutar("INSERT INTO detalle_tickets (tickets_id, loterias_id, animalitos_id, sorteos_id, monto, estatus) VALUES (@p0, 1, 6, 1, 10, 1)", numero)
+    End Sub
+
+    <Fact>
+    Public Sub TraerDevuelveLasJugadasDeUnTicketALaVenta()
+        Dim lineas As List(Of String) = Nothing
+        Pantalla.Ejecutar(Sub()
+                              VenderTicket()
+                              For Each numero In {"99", "1"}
+                                  Pantalla.AlAbrir(Of Traer)(Sub(f)
+                                                                 f.BunifuTextbox1.Text = numero
+                                                                 Pantalla.Clic(f.BunifuFlatButton1)
+                                                                 If f.Visible Then f.Close()
+                                                             End Sub)
+                                  Pantalla.Clic(v.BunifuImageButton4)
+                              Next
+                              lineas = Filas()
+                          End Sub)
+        Assert.Equal({"El ticket no fue encontrado"}, Pantalla.Mensajes)
+        Assert.Equal({"Granja|05|Leon|Granja 1PM|10.00|0.27|", "Granja|12|Caballo|Granja 1PM|20.00|0.55|"}, lineas)
+    End Sub
+
+    <Fact>
+    Public Sub UnTicketTraidoConUnSorteoCerradoNoSeImprime()
+        Pantalla.Ejecutar(Sub()
+                              TicketDeUnSorteoCerrado(7)
+                              Pantalla.Entrar()
+                              Pantalla.AlAbrir(Of Traer)(Sub(f)
+                                                             f.BunifuTextbox1.Text = "7"
+                                                             Pantalla.Clic(f.BunifuFlatButton1)
+                                                         End Sub)
+                              Pantalla.Clic(v.BunifuImageButton4)
+                              Pantalla.Clic(v.BunifuImageButton3)
+                          End Sub)
+        Assert.Equal({"El sorteo 1 ya fue Cerrado"}, Pantalla.Mensajes)
+        Assert.Equal(1L, Datos.Valor("SELECT COUNT(*) FROM tickets"))
+    End Sub
+
+    <Fact>
+    Public Sub AnularMuestraElTicketYLoAnula()
+        Dim lineas = 0
+        Pantalla.Ejecutar(Sub()
+                              VenderTicket()
+                              Pantalla.AlAbrir(Of Anular)(Sub(f)
+                                                              f.BunifuTextbox1.Text = "1"
+                                                              Pantalla.Clic(f.BunifuImageButton1)
+                                                              lineas = f.BunifuCustomDataGrid1.Rows.Count
+                                                              Pantalla.Clic(f.BunifuFlatButton1)
+                                                          End Sub)
+                              Pantalla.Clic(v.BunifuImageButton2)
+                          End Sub)
+        Assert.Equal(2, lineas)
+        Assert.Equal({"Esta seguro de anular el ticket?", "Ticket anulado correctamente"}, Pantalla.Mensajes)
+        Assert.Equal(0, Datos.Valor("SELECT estatus FROM tickets WHERE numero = 1"))
+        Assert.Equal(0L, Datos.Valor("SELECT COUNT(*) FROM detalle_tickets WHERE estatus <> 0"))
+    End Sub
+
+    <Fact>
+    Public Sub NoSeAnulaUnTicketYaAnuladoNiUnoDeSorteosCerrados()
+        Pantalla.Ejecutar(Sub()
+                              TicketDeUnSorteoCerrado(7)
+                              Datos.Ejecutar("UPDATE tickets SET estatus = 0 WHERE id = 7")
+                              TicketDeUnSorteoCerrado(8)
+                              Pantalla.Entrar()
+                              For Each numero In {"7", "8"}
+                                  Pantalla.AlAbrir(Of Anular)(Sub(f)
+                                                                  f.BunifuTextbox1.Text = numero
+                                                                  Pantalla.Clic(f.BunifuImageButton1)
+                                                                  Pantalla.Clic(f.BunifuFlatButton1)
+                                                                  f.Close()
+                                                              End Sub)
+                                  Pantalla.Clic(v.BunifuImageButton2)
+                              Next
+                          End Sub)
+        Assert.Equal({"Esta seguro de anular el ticket?", "El ticket ya fue anulado",
+                      "Esta seguro de anular el ticket?", "El ticket tiene sorteos cerrados, no puede ser anulado"}, Pantalla.Mensajes)
+        Assert.Equal(1, Datos.Valor("SELECT estatus FROM tickets WHERE id = 8"))
+    End Sub
+End Class
