@@ -76,9 +76,12 @@ Namespace Bunifu.Framework.UI
         Inherits Label
     End Class
 
+    ''' <summary>A date picker; its colours are kept as plain properties, as Mono's picker paints white only.</summary>
     Public Class BunifuDatepicker
         Inherits DateTimePicker
         Public Property BorderRadius As Integer
+        Public Shadows Property BackColor As Color
+        Public Shadows Property ForeColor As Color
 
         Public Property FormatCustom As String
             Get

@@ -28,6 +28,7 @@ Public Class TraerAnularPruebas
 
     <Fact>
     Public Sub UnTicketTraidoConUnSorteoCerradoNoSeImprime()
+        Dim marcados = -1
         Pantalla.Ejecutar(Sub()
                               TicketDeUnSorteoCerrado(7)
                               Pantalla.Entrar()
@@ -36,8 +37,12 @@ Public Class TraerAnularPruebas
                                                              Pantalla.Clic(f.BunifuFlatButton1)
                                                          End Sub)
                               Pantalla.Clic(v.BunifuImageButton4)
+                              Marcar("Granja 1PM")
                               Pantalla.Clic(v.BunifuImageButton3)
+                              ' The draws are loaded again, none of them checked.
+                              marcados = MyProject.Forms.Principal.FlowLayoutPanel1.Controls.Cast(Of Control)().SelectMany(Function(p) p.Controls.OfType(Of Bunifu.Framework.UI.BunifuCheckbox)()).Count(Function(c) c.Checked)
                           End Sub)
+        Assert.Equal(0, marcados)
         Assert.Equal({"El sorteo 1 ya fue Cerrado"}, Pantalla.Mensajes)
         Assert.Equal(1L, Datos.Valor("SELECT COUNT(*) FROM tickets"))
     End Sub
