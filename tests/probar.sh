@@ -14,7 +14,7 @@ export PLAYLOT_SERVIDOR=127.0.0.1:8086 PLAYLOT_PDF=$(getent passwd "$(id -un)" |
 export HOME=$(mktemp -d)
 pasaron=0 fallaron=0
 for prueba in $(awk '/Public Class/{c=$3} /<Fact>/{f=1; next} f && /Public Sub/{sub(/\(.*/, "", $3); print c "." $3; f=0}' tests/PlayLot.Tests/*.vb); do
-  inicio=$SECONDS; salida=$(cd tests/PlayLot.Tests/bin/Debug/net48 && timeout 300 mono "$RUNNER" PlayLot.Tests.dll -parallel none -noshadow -noappdomain -method "PlayLot.Tests.$prueba" 2>&1)
+  inicio=$SECONDS; salida=$(cd tests/PlayLot.Tests/bin/Debug/net48 && timeout 120 mono "$RUNNER" PlayLot.Tests.dll -parallel none -noshadow -noappdomain -method "PlayLot.Tests.$prueba" 2>&1)
   if grep -q "Total: 1, Errors: 0, Failed: 0" <<<"$salida"; then
     pasaron=$((pasaron + 1)); echo "ok    $prueba ($((SECONDS - inicio)) s)"
   else

@@ -33,6 +33,10 @@ Public Class Pantalla
                                        fallo = If(fallo, ex)
                                    End Try
                                    reloj.Stop()
+                                   ' Forms left to the finalizer hang Mono on its way out.
+                                   For Each campo In MyProject.Forms.GetType().GetFields().Where(Function(c) GetType(Form).IsAssignableFrom(c.FieldType))
+                                       CType(campo.GetValue(MyProject.Forms), Form)?.Dispose()
+                                   Next
                                End Sub)
         hilo.SetApartmentState(ApartmentState.STA)
         hilo.Start()
