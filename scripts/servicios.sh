@@ -17,7 +17,7 @@ mysql -e "CREATE DATABASE IF NOT EXISTS $BASE;
 [ -n "$(mysql -N -e "SHOW TABLES LIKE 'users'" "$BASE")" ] || mysql "$BASE" < "$RAIZ/db/schema.sql"
 [ "$(mysql -N -e "SELECT COUNT(*) FROM users" "$BASE")" != 0 ] || mysql "$BASE" < "$RAIZ/stubs/datos.sql"
 
-lpstat -r >/dev/null 2>&1 || { cupsd </dev/null >/dev/null 2>&1; sleep 1; }
+lpstat -r 2>/dev/null | grep -q "^scheduler is running" || { cupsd </dev/null >/dev/null 2>&1; sleep 1; }
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
 lpadmin -d PDF
 
