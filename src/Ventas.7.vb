@@ -72,4 +72,9 @@ Partial Public Class ventas
     Private Sub txtNumeroTripleta_Leave(sender As Object, e As EventArgs) Handles txtNumeroTripleta.Leave
 
     End Sub
+
+    ' Mono gives a clicked MaskedTextBox no focus once a dialog has been closed.
+    Private Sub txtNumeroTripleta_MouseDown(sender As Object, e As MouseEventArgs) Handles txtNumeroTripleta.MouseDown
+        txtNumeroTripleta.Focus()
+    End Sub
 End Class
