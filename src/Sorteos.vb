@@ -1,16 +1,9 @@
 Public Class Sorteos
     Private Sub Sorteos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            Dim lista As New List(Of LoteriasDB)
-            For Each l In ApiService.getLoterias()
-                Dim loteria As New LoteriasDB
-                loteria.id = l("id")
-                loteria.nombre = l("nombre")
-                lista.Add(loteria)
-            Next
             listLoterias.DisplayMember = "nombre"
             listLoterias.ValueMember = "id"
-            listLoterias.DataSource = lista
+            listLoterias.DataSource = LoteriasDB.todas()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
         End Try
