@@ -9,7 +9,7 @@ Public Class Actualizar
             Dim encontrado As Boolean = False
             If BunifuCustomDataGrid1.Rows.Count > 0 Then
                 For i As Integer = 0 To BunifuCustomDataGrid1.Rows.Count - 1 Step 1
-                    For a As Integer = 0 To ventas.BunifuCustomDataGrid1.Rows.Count - 1 Step 1
+                    For a As Integer = ventas.BunifuCustomDataGrid1.Rows.Count - 1 To 0 Step -1
                         ' When the checkbox is clear, lines match on id (column 2) and closing
                         ' time (column 6). When it is checked, they match on number (3), closing
                         ' time (6) and lottery id (0).
@@ -36,13 +36,10 @@ Public Class Actualizar
                                     ventas.BunifuCustomDataGrid1.Rows(a).Cells(10).Value = BunifuCustomDataGrid1.Rows(i).Cells(10).Value
                                     ventas.BunifuCustomDataGrid1.Rows(a).Cells(11).Value = BunifuCustomDataGrid1.Rows(i).Cells(11).Value
                                 Else
-                                    ' A line with zero or negative room is removed. Exit For is
-                                    ' required because the loop bound was fixed before the
-                                    ' removal, so later indexes would run past the shifted rows.
-                                    ' Only the first matching line is dropped for each
-                                    ' availability row, while every matching line is updated.
+                                    ' A line with zero or negative room is removed. The lines
+                                    ' are walked from the last, so a removal shifts none still to
+                                    ' be seen, and every matching line is dropped.
                                     ventas.BunifuCustomDataGrid1.Rows.RemoveAt(a)
-                                    Exit For
                                 End If
                             End If
                         Else
@@ -62,7 +59,6 @@ Public Class Actualizar
                                     ventas.BunifuCustomDataGrid1.Rows(a).Cells(11).Value = BunifuCustomDataGrid1.Rows(i).Cells(11).Value
                                 Else
                                     ventas.BunifuCustomDataGrid1.Rows.RemoveAt(a)
-                                    Exit For
                                 End If
                             End If
                         End If

@@ -31,7 +31,8 @@ Module ApiService
     End Function
 
     Public Function userIn(ByVal user As String, ByVal pass As String)
-        Dim uriget As String = servidor + "/login/entrar/" + user + "/" + pass + "/" + serial
+        ' Each value is escaped, so that a "/", "?" or "#" in it stays inside its own segment.
+        Dim uriget As String = servidor + "/login/entrar/" + Uri.EscapeDataString(user) + "/" + Uri.EscapeDataString(pass) + "/" + serial
         Dim urlget As New Uri(uriget)
         Try
             Request = DirectCast(WebRequest.Create(urlget), HttpWebRequest)

@@ -225,6 +225,8 @@ Public Class Pagar
             Else
                 MsgBox("El ticket no fue encontrado", vbExclamation, "Mensaje del Sistema")
                 BunifuImageButton3.Enabled = False
+                BunifuCustomLabel2.Visible = False
+                BunifuCustomDataGrid1.Visible = False
             End If
 
 

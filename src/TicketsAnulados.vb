@@ -43,9 +43,9 @@ Public Class TicketsAnulados
             If Not rptTickes Is Nothing Then
                 ' An empty msg means success; any other text is shown as no results.
                 If rptTickes("msg") = "" Then
+                    Dim est As String = ""
                     For Each row In rptTickes("data")
                         Dim estatus As String = ""
-                        Dim est As String = ""
                         If est <> row("id").ToString() Then
                             ' Status codes from the report; any unlisted code shows as "No
                             ' Definido".
@@ -86,6 +86,7 @@ Public Class TicketsAnulados
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
             BunifuCustomLabel2.Text = "0"
+            BunifuCustomLabel4.Text = "0"
         End Try
     End Sub
 
@@ -128,6 +129,8 @@ Public Class TicketsAnulados
     End Sub
 
     Private Sub BunifuCustomDataGrid1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles BunifuCustomDataGrid1.CellDoubleClick
+        ' A double click on a column header has no row of its own.
+        If e.RowIndex < 0 Then Exit Sub
         ' Cell 0 is the hidden id column, which holds the ticket id.
         DetalleTicket.ticket = CInt(BunifuCustomDataGrid1.CurrentRow.Cells(0).Value)
         DetalleTicket.ShowDialog()
@@ -135,7 +138,11 @@ Public Class TicketsAnulados
 
     ' Imprimir
 
+    ''' <summary>The first row of the list that the next printed page shows.</summary>
+    Private filaSiguiente As Integer
+
     Private Sub BunifuImageButton3_Click(sender As Object, e As EventArgs) Handles BunifuImageButton3.Click
+        filaSiguiente = 0
         ' This prints to the default printer without a dialog.
         PrintDocument1.Print()
     End Sub
@@ -148,13 +155,24 @@ Public Class TicketsAnulados
 
             e.Graphics.DrawString("Listado de Tickets Anulados " & BunifuDatepicker1.Value.ToString("dd/MM/yyyy"), fuenteTitulo, Brushes.Black, New Rectangle(1, 1, 200, 20))
             e.Graphics.DrawString("Ticket       Monto       Estatus", fuenteTitulo, Brushes.Black, New Rectangle(1, 40, 200, 20))
-            For i As Integer = 0 To BunifuCustomDataGrid1.Rows.Count - 1
+            For i As Integer = filaSiguiente To BunifuCustomDataGrid1.Rows.Count - 1
+                ' A page keeps room for this row and the two closing lines; the rows left go on
+                ' the next page.
+                If y + 64 > e.MarginBounds.Bottom Then
+                    filaSiguiente = i
+                    e.HasMorePages = True
+                    Exit For
+                End If
                 ' Cells 1, 2 and 4 are ticket, amount in Bs. and status, one row every 22 units.
                 e.Graphics.DrawString(BunifuCustomDataGrid1.Rows(i).Cells(1).Value & "   " & BunifuCustomDataGrid1.Rows(i).Cells(2).Value & "  " & BunifuCustomDataGrid1.Rows(i).Cells(4).Value, fuente, Brushes.Black, New Rectangle(1, y, 200, 20))
                 y += 22
             Next
-            e.Graphics.DrawString("Fecha: " & Convert.ToDateTime(Principal.hora.Text).ToShortDateString, fuenteTitulo, Brushes.Black, New Rectangle(1, y, 200, 20))
-            e.Graphics.DrawString("Hora: " & Convert.ToDateTime(Principal.hora.Text), fuenteTitulo, Brushes.Black, New Rectangle(1, y + 22, 200, 20))
+            If Not e.HasMorePages Then
+                e.Graphics.DrawString("Fecha: " & Convert.ToDateTime(Principal.hora.Text).ToShortDateString, fuenteTitulo, Brushes.Black, New Rectangle(1, y, 200, 20))
+                e.Graphics.DrawString("Hora: " & Convert.ToDateTime(Principal.hora.Text), fuenteTitulo, Brushes.Black, New Rectangle(1, y + 22, 200, 20))
+            End If
+            fuente.Dispose()
+            fuenteTitulo.Dispose()
         Catch ex As MySqlException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
             If Con.State = ConnectionState.Open Then Con.Close()

@@ -142,13 +142,19 @@ Public Class TicketsGanadores
     End Sub
 
     Private Sub BunifuCustomDataGrid1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles BunifuCustomDataGrid1.CellDoubleClick
+        ' A double click on a column header has no row of its own.
+        If e.RowIndex < 0 Then Exit Sub
         ' Cell 0 is the hidden id column, not the ticket number.
         DetalleTicket.ticket = BunifuCustomDataGrid1.CurrentRow.Cells(0).Value
         DetalleTicket.agencia = listLoterias.SelectedValue
         DetalleTicket.ShowDialog()
     End Sub
 
+    ''' <summary>The first row of the list that the next printed page shows.</summary>
+    Private filaSiguiente As Integer
+
     Private Sub BunifuImageButton3_Click(sender As Object, e As EventArgs) Handles BunifuImageButton3.Click
+        filaSiguiente = 0
         PrintDocument1.Print()
     End Sub
 
@@ -166,8 +172,15 @@ Public Class TicketsGanadores
             Dim total As Decimal = Nothing
 
             e.Graphics.DrawString("Listado de Tickets Ganadores " & BunifuDatepicker1.Value.ToString("dd/MM/yyyy"), fuenteTitulo, Brushes.Black, New Rectangle(1, 1, 200, 20))
-            e.Graphics.DrawString("Ticket       Monto       Estatus", fuenteTitulo, Brushes.Black, New Rectangle(1, 40, 200, 20))
-            For i As Integer = 0 To BunifuCustomDataGrid1.Rows.Count - 1
+            e.Graphics.DrawString("Ticket       Estatus       Premio", fuenteTitulo, Brushes.Black, New Rectangle(1, 40, 200, 20))
+            For i As Integer = filaSiguiente To BunifuCustomDataGrid1.Rows.Count - 1
+                ' A page keeps room for this row and the two closing lines; the rows left go on
+                ' the next page.
+                If y + 64 > e.MarginBounds.Bottom Then
+                    filaSiguiente = i
+                    e.HasMorePages = True
+                    Exit For
+                End If
                 With BunifuCustomDataGrid1
                     ' Cells 1, 4 and 5 are ticket, status and prize in Bs., one row every 22
                     ' units.
@@ -175,9 +188,14 @@ Public Class TicketsGanadores
                     y += 22
                 End With
             Next
-            ' Principal.hora must hold text that parses as a date and time.
-            e.Graphics.DrawString("Fecha: " & Convert.ToDateTime(Principal.hora.Text).ToShortDateString, fuenteTitulo, Brushes.Black, New Rectangle(1, y, 200, 20))
-            e.Graphics.DrawString("Hora: " & Convert.ToDateTime(Principal.hora.Text), fuenteTitulo, Brushes.Black, New Rectangle(1, y + 22, 200, 20))
+            If Not e.HasMorePages Then
+                ' Principal.hora must hold text that parses as a date and time.
+                e.Graphics.DrawString("Fecha: " & Convert.ToDateTime(Principal.hora.Text).ToShortDateString, fuenteTitulo, Brushes.Black, New Rectangle(1, y, 200, 20))
+                e.Graphics.DrawString("Hora: " & Convert.ToDateTime(Principal.hora.Text), fuenteTitulo, Brushes.Black, New Rectangle(1, y + 22, 200, 20))
+            End If
+            fuente.Dispose()
+            fuenteTitulo.Dispose()
+            fuenteMini.Dispose()
 
 
         Catch myerror As MySqlException

@@ -35,12 +35,12 @@ Partial Public Class ventas
     Private Sub validarNumeros()
 
         ' Empty text or a leading, trailing or doubled comma gives an empty part, which fails the
-        ' check below.
+        ' check below, as do a count of parts other than three and a part that is not all digits.
         Dim arr As String() = txtNumeroTripleta.Text.Split(",")
 
         For Each letraNumero In arr
 
-            If letraNumero = "" Then
+            If letraNumero = "" Or arr.Length <> 3 Or Not letraNumero.All(AddressOf Char.IsDigit) Then
 
                 MsgBox("El formato es incorrecto, debe contener 3 numeros" & vbCrLf & "Ejemplo: '00,01,02' ", 48)
                 txtNumeroTripleta.Focus()
@@ -64,7 +64,7 @@ Partial Public Class ventas
 
         Next
 
-        ' Only reached when no part is empty and no part repeats.
+        ' Only reached with three parts of digits that do not repeat.
         txtMonto.Focus()
 
     End Sub

@@ -59,7 +59,7 @@ Public Class login
             End If
 
             Return tmpUsuario
-        Catch ex As MySqlException
+        Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
             Return tmpUsuario
         End Try

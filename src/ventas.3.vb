@@ -174,9 +174,9 @@ Partial Public Class ventas
         Next
 
         txtTotal.Text = tot.ToString("N" & My.Settings.decimales.ToString)
-        ' Converts to the second currency, for example 100 / 4 = 25. Only "" and "0.00" are
+        ' Converts to the second currency, for example 100 / 4 = 25. An empty or zero rate is
         ' skipped, and then txtTotal2 keeps its previous text.
-        If txtTasa.Text <> "0.00" And txtTasa.Text <> "" Then
+        If txtTasa.Text <> "" AndAlso CDec(txtTasa.Text) <> 0 Then
 
             txtTotal2.Text = (tot / CDec(txtTasa.Text)).ToString("N" & My.Settings.decimales.ToString)
         End If
@@ -197,8 +197,8 @@ Partial Public Class ventas
         If Principal.horaInternet Then
             For i As Integer = 0 To BunifuCustomDataGrid1.Rows.Count - 1
                 'comparasion de la hora ultimo chequeo del sorteo en la tabla con la hora del servidor
-
-                If Convert.ToDateTime(BunifuCustomDataGrid1.Rows(i).Cells(6).Value).ToString("HH:mm") < Convert.ToDateTime(Principal.hora.Text).ToString("HH:mm") Then
+                ' As in agregar, a draw counts as closed from its own minute on.
+                If Convert.ToDateTime(BunifuCustomDataGrid1.Rows(i).Cells(6).Value).ToString("HH:mm") <= Convert.ToDateTime(Principal.hora.Text).ToString("HH:mm") Then
                     MsgBox("El sorteo " & BunifuCustomDataGrid1.Rows(i).Cells(5).Value.ToString & " ya fue Cerrado", MsgBoxStyle.Exclamation, "Mensaje del Sistema")
                     limpiar()
                     cargarSorteos()

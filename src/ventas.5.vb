@@ -243,6 +243,9 @@ Partial Public Class ventas
                    "Ticket Nº: " + respose(0)("ticket").ToString + vbCr +
                    "Serial: " + respose(0)("serial").ToString, MsgBoxStyle.Information, "Mensaje del Sistema")
             End If
+            letra8.Dispose()
+            letra8N.Dispose()
+            letra7.Dispose()
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")

@@ -201,6 +201,9 @@ Partial Public Class ventas
             If configura.msg = 1 Then
                 MsgBox("Ticket Guardado Correctamente" & vbCr & "Ticket Nº: " & ticket & vbCr & "Serial: " & numserie, MsgBoxStyle.Information, "Mensaje del Sistema")
             End If
+            fd.Dispose()
+            FontBold.Dispose()
+            Fonts.Dispose()
 
         Catch ex As MySqlException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
@@ -349,6 +352,9 @@ Partial Public Class ventas
             If verConf.Tables(0).Rows(0)("msg").ToString = "1" Then
                 MsgBox("Ticket Guardado Correctamente" & vbCr & "Ticket Nº: " & verTk.Tables(0).Rows(0).Item("ticket").ToString & vbCr & "Serial: " & verTk.Tables(0).Rows(0).Item("serial").ToString, MsgBoxStyle.Information, "Mensaje del Sistema")
             End If
+            fd.Dispose()
+            FontBold.Dispose()
+            Fonts.Dispose()
 
         Catch ex As MySqlException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")

@@ -36,7 +36,9 @@ Module Api
     Sub Atender(ctx As HttpListenerContext)
         Dim texto As String
         Try
-            Dim partes = ctx.Request.Url.AbsolutePath.Substring(1).Split("/"c).Select(Function(p) Uri.UnescapeDataString(p)).ToArray()
+            ' The raw path, as sent: each segment is unescaped on its own, so a "/" or "?" escaped in a
+            ' value stays inside it.
+            Dim partes = ctx.Request.RawUrl.Split("?"c)(0).Substring(1).Split("/"c).Select(Function(p) Uri.UnescapeDataString(p)).ToArray()
             Dim cuerpo = New StreamReader(ctx.Request.InputStream).ReadToEnd()
             texto = Responder(partes, cuerpo)
             If texto Is Nothing Then

@@ -2,7 +2,9 @@ Public Class LoginPruebas
     <Fact>
     Public Sub UnUsuarioValidoAbrePrincipal()
         Pantalla.Ejecutar(Sub()
-                              Pantalla.Entrar()
+                              ' A password may hold the marks that split an address.
+                              Datos.Ejecutar("UPDATE users SET password = SHA1(@p0) WHERE id = 2", "caja/1?#")
+                              Pantalla.Entrar("caja1", "caja/1?#")
                               Assert.True(MyProject.Forms.Principal.Visible)
                               Assert.False(MyProject.Forms.login.Visible)
                               Assert.Equal("caja1 - Caja", MyProject.Forms.Principal.BunifuCustomLabel1.Text)
@@ -25,9 +27,13 @@ Public Class LoginPruebas
                               Pantalla.Entrar("caja1", "otra")
                               Pantalla.Entrar("caja1", "")
                               Pantalla.Entrar("nadie", "caja123")
+                              ' The service's answer lacks the administrator of the user.
+                              Datos.Ejecutar("UPDATE users SET users_id = NULL WHERE id = 2")
+                              Pantalla.Entrar()
                               Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is Principal)
                           End Sub)
-        Assert.Equal(Enumerable.Repeat("Usuario y/o contraseña no validos", 3), Pantalla.Mensajes)
+        Assert.Equal(Enumerable.Repeat("Usuario y/o contraseña no validos", 3), Pantalla.Mensajes.Take(3))
+        Assert.Equal(4, Pantalla.Mensajes.Count)
     End Sub
 
     <Fact>

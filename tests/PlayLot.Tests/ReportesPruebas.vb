@@ -78,6 +78,10 @@ Public Class ReportesPruebas
                                                                         Buscar(f.listLoterias, f.listSorteos, f.BunifuImageButton1, "Todos", "Todos")
                                                                         vista = Lista(f.BunifuCustomDataGrid1)
                                                                         totales = {f.BunifuCustomLabel2.Text, f.BunifuCustomLabel4.Text}
+                                                                        ' Sixty more winners of the Granja 1PM, tickets 3 to 62, fill more than a page.
+                                                                        Datos.Ejecutar("INSERT INTO tickets (id, numero, estatus, users_id, total, serial, tasa, created_at) SELECT 100 + seq, 2 + seq, 2, 2, 1, 100 + seq, 36.50, CONCAT(CURDATE(), ' 08:30:00') FROM seq_1_to_60")
+                                                                        Datos.Ejecutar("INSERT INTO detalle_tickets (tickets_id, loterias_id, animalitos_id, sorteos_id, monto, estatus) SELECT 100 + seq, 1, 6, 5, 1, 2 FROM seq_1_to_60")
+                                                                        Buscar(f.listLoterias, f.listSorteos, f.BunifuImageButton1, "Todos", "Todos")
                                                                         Pantalla.Clic(f.BunifuImageButton3)
                                                                         Buscar(f.listLoterias, f.listSorteos, f.BunifuImageButton1, "Granja", "Todos")
                                                                         DobleClic(f.BunifuCustomDataGrid1)
@@ -91,9 +95,13 @@ Public Class ReportesPruebas
         Assert.Equal({"300.00", "8.22"}, totales)
         Assert.Equal({"07|Perico|Granja 1PM|10.00|Ganador"}, detalle)
         Assert.Equal({"No se encontraron resultados"}, Pantalla.Mensajes)
-        Dim listado = TextoDelTicket(antes)
-        Assert.Contains("Listado de Tickets Ganadores", listado)
-        Assert.Matches("2\s+Ganador\s+300.00", listado)
+        Dim paginas = TextoDelTicket(antes).Split(ChrW(12))
+        Assert.Contains("Listado de Tickets Ganadores", paginas(0))
+        Assert.Matches("2\s+Ganador\s+300.00", paginas(0))
+        Assert.DoesNotContain("Fecha:", paginas(0))
+        Assert.Contains("Listado de Tickets Ganadores", paginas(1))
+        Assert.Matches("62\s+Ganador", paginas(1))
+        Assert.Contains("Fecha:", paginas(1))
     End Sub
 
     ''' <summary>A double click on the first row, as on the ticket's number.</summary>

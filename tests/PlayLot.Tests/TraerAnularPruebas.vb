@@ -1,10 +1,10 @@
 Imports PlayLot.Tests.VentasPruebas
 
 Public Class TraerAnularPruebas
-    ''' <summary>A ticket of caja1 sold today on the Granja 9AM, a draw already closed.</summary>
-    Private Shared Sub TicketDeUnSorteoCerrado(numero As Integer)
+    ''' <summary>A ticket of caja1 sold today on the Granja 9AM (or another draw), a draw already closed.</summary>
+    Private Shared Sub TicketDeUnSorteoCerrado(numero As Integer, Optional sorteo As Integer = 1)
         Datos.Ejecutar("INSERT INTO tickets (id, numero, estatus, users_id, total, serial, tasa, created_at) VALUES (@p0, @p0, 1, 2, 10, @p0, 36.50, CONCAT(CURDATE(), ' 08:30:00'))", numero)
-        Datos.Ejecutar("INSERT INTO detalle_tickets (tickets_id, loterias_id, animalitos_id, sorteos_id, monto, estatus) VALUES (@p0, 1, 6, 1, 10, 1)", numero)
+        Datos.Ejecutar("INSERT INTO detalle_tickets (tickets_id, loterias_id, animalitos_id, sorteos_id, monto, estatus) VALUES (@p0, 1, 6, @p1, 10, 1)", numero, sorteo)
     End Sub
 
     <Fact>
@@ -31,20 +31,26 @@ Public Class TraerAnularPruebas
         Dim marcados = -1
         Pantalla.Ejecutar(Sub()
                               TicketDeUnSorteoCerrado(7)
+                              ' Ticket 8's draw, the Granja 10AM, closes at this very minute.
+                              TicketDeUnSorteoCerrado(8, 2)
+                              Datos.Ejecutar("UPDATE sorteos SET sorteo = @p0 WHERE id = 2", Convert.ToDateTime(ApiService.getHora()).ToString("HH:mm"))
                               Pantalla.Entrar()
-                              Pantalla.AlAbrir(Of Traer)(Sub(f)
-                                                             f.BunifuTextbox1.Text = "7"
-                                                             Pantalla.Clic(f.BunifuFlatButton1)
-                                                         End Sub)
-                              Pantalla.Clic(v.BunifuImageButton4)
-                              Marcar("Granja 1PM")
-                              Pantalla.Clic(v.BunifuImageButton3)
-                              ' The draws are loaded again, none of them checked.
-                              marcados = MyProject.Forms.Principal.FlowLayoutPanel1.Controls.Cast(Of Control)().SelectMany(Function(p) p.Controls.OfType(Of Bunifu.Framework.UI.BunifuCheckbox)()).Count(Function(c) c.Checked)
+                              For Each numero In {"7", "8"}
+                                  Pantalla.AlAbrir(Of Traer)(Sub(f)
+                                                                 f.BunifuTextbox1.Text = numero
+                                                                 Pantalla.Clic(f.BunifuFlatButton1)
+                                                             End Sub)
+                                  Pantalla.Clic(v.BunifuImageButton4)
+                                  Marcar("Granja 1PM")
+                                  Pantalla.Clic(v.BunifuImageButton3)
+                                  ' The draws are loaded again, none of them checked.
+                                  marcados = Math.Max(marcados, MyProject.Forms.Principal.FlowLayoutPanel1.Controls.Cast(Of Control)().SelectMany(Function(p) p.Controls.OfType(Of Bunifu.Framework.UI.BunifuCheckbox)()).Count(Function(c) c.Checked))
+                                  Pantalla.Clic(v.BunifuImageButton5)
+                              Next
                           End Sub)
         Assert.Equal(0, marcados)
-        Assert.Equal({"El sorteo 1 ya fue Cerrado"}, Pantalla.Mensajes)
-        Assert.Equal(1L, Datos.Valor("SELECT COUNT(*) FROM tickets"))
+        Assert.Equal({"El sorteo 1 ya fue Cerrado", "Esta seguro de borrar el ticket?", "El sorteo 2 ya fue Cerrado", "Esta seguro de borrar el ticket?"}, Pantalla.Mensajes)
+        Assert.Equal(2L, Datos.Valor("SELECT COUNT(*) FROM tickets"))
     End Sub
 
     <Fact>

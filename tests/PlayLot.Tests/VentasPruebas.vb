@@ -182,7 +182,7 @@ Public Class VentasPruebas
                               Pantalla.Clic(v.BunifuCheckbox1)
                               Pantalla.Clic(v.BunifuCheckbox1)
                               Assert.True(v.BunifuCheckbox1.Checked)
-                              For Each tripleta In {"01,,03", "01,01,03"}
+                              For Each tripleta In {"01,,03", "01,02", "01,02,03,04", "01,a2,03", "01,01,03"}
                                   v.txtNumeroTripleta.Text = tripleta
                                   Pantalla.Tecla(v.txtNumeroTripleta, ChrW(13))
                               Next
@@ -193,7 +193,8 @@ Public Class VentasPruebas
                               Next
                               lineas = Filas()
                           End Sub)
-        Assert.Equal({"No puede desactivar el modo tripleta", "El formato es incorrecto, debe contener 3 numeros" & vbCrLf & "Ejemplo: '00,01,02' ", "Hay valores repetidos en los numeros seleccionados",
+        Dim formato = "El formato es incorrecto, debe contener 3 numeros" & vbCrLf & "Ejemplo: '00,01,02' "
+        Assert.Equal({"No puede desactivar el modo tripleta", formato, formato, formato, formato, "Hay valores repetidos en los numeros seleccionados",
                       "Combinacion ya agregada!", "Algunos numeros de la jugada no existen en la loteria **Granja**"}, Pantalla.Mensajes)
         Assert.Equal({"Granja|01,02,03||Granja 1PM|5.00|0.14|"}, lineas)
     End Sub
