@@ -6,9 +6,8 @@ Public Class Actualizar
 
     Private Sub BunifuImageButton1_Click(sender As Object, e As EventArgs) Handles BunifuImageButton1.Click
         Try
-            Dim encontrado As Boolean = False
             If BunifuCustomDataGrid1.Rows.Count > 0 Then
-                For i As Integer = 0 To BunifuCustomDataGrid1.Rows.Count - 1 Step 1
+                For i As Integer = 0 To BunifuCustomDataGrid1.Rows.Count - 1
                     For a As Integer = ventas.BunifuCustomDataGrid1.Rows.Count - 1 To 0 Step -1
                         ' When the checkbox is clear, lines match on id (column 2) and closing
                         ' time (column 6). When it is checked, they match on number (3), closing

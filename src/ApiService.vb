@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Net
 Imports System.Web.Script.Serialization
 Imports Newtonsoft.Json
-Imports PlayLot.ConversionJson
 
 Module ApiService
     Dim Request As HttpWebRequest
@@ -226,8 +225,7 @@ Module ApiService
             Response = DirectCast(Request.GetResponse(), HttpWebResponse)
             Dim Reader = New StreamReader(Response.GetResponseStream())
             Dim Result = Reader.ReadToEnd()
-            Dim resultDeserial = Result
-            Return resultDeserial
+            Return Result
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Mensaje del Sistema")
             Return "error"
@@ -539,8 +537,7 @@ Module ApiService
             Response = DirectCast(Request.GetResponse(), HttpWebResponse)
             Dim Reader = New StreamReader(Response.GetResponseStream())
             Dim Result = Reader.ReadToEnd()
-            Dim resultDeserial = Result
-            Return resultDeserial
+            Return Result
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Mensaje del Sistema")
             Return Nothing

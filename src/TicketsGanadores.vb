@@ -160,16 +160,9 @@ Public Class TicketsGanadores
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
-            Dim bandera As Boolean = False
             Dim fuente As Font = New Font("Arial", 8)
             Dim fuenteTitulo As Font = New Font("Arial", 8, FontStyle.Bold)
-            Dim fuenteMini As Font = New Font("Arial", 7)
             Dim y As Integer = 60
-            Dim espacio As Integer = 0
-            Dim ace As Integer = 0
-            Dim nr As Integer = 0
-            Dim mostro = False
-            Dim total As Decimal = Nothing
 
             e.Graphics.DrawString("Listado de Tickets Ganadores " & BunifuDatepicker1.Value.ToString("dd/MM/yyyy"), fuenteTitulo, Brushes.Black, New Rectangle(1, 1, 200, 20))
             e.Graphics.DrawString("Ticket       Estatus       Premio", fuenteTitulo, Brushes.Black, New Rectangle(1, 40, 200, 20))
@@ -181,12 +174,9 @@ Public Class TicketsGanadores
                     e.HasMorePages = True
                     Exit For
                 End If
-                With BunifuCustomDataGrid1
-                    ' Cells 1, 4 and 5 are ticket, status and prize in Bs., one row every 22
-                    ' units.
-                    e.Graphics.DrawString(BunifuCustomDataGrid1.Rows(i).Cells(1).Value & "   " & BunifuCustomDataGrid1.Rows(i).Cells(4).Value & "  " & BunifuCustomDataGrid1.Rows(i).Cells(5).Value, fuente, Brushes.Black, New Rectangle(1, y, 200, 20))
-                    y += 22
-                End With
+                ' Cells 1, 4 and 5 are ticket, status and prize in Bs., one row every 22 units.
+                e.Graphics.DrawString(BunifuCustomDataGrid1.Rows(i).Cells(1).Value & "   " & BunifuCustomDataGrid1.Rows(i).Cells(4).Value & "  " & BunifuCustomDataGrid1.Rows(i).Cells(5).Value, fuente, Brushes.Black, New Rectangle(1, y, 200, 20))
+                y += 22
             Next
             If Not e.HasMorePages Then
                 ' Principal.hora must hold text that parses as a date and time.
@@ -195,7 +185,6 @@ Public Class TicketsGanadores
             End If
             fuente.Dispose()
             fuenteTitulo.Dispose()
-            fuenteMini.Dispose()
 
 
         Catch myerror As MySqlException

@@ -70,7 +70,7 @@ Public Class login
     Private Sub login_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' es-ES formats 1234.5 as "1.234,5"; with the two separators swapped below it gives
         ' "1,234.5".
-        Dim currentCulture As CultureInfo = New CultureInfo("es-ES").Clone
+        Dim currentCulture As CultureInfo = New CultureInfo("es-ES")
         ' Change the decimal separator to "." and the group separator to ",".
         currentCulture.NumberFormat.NumberDecimalSeparator = "."
         currentCulture.NumberFormat.NumberGroupSeparator = ","

@@ -20,7 +20,7 @@ Partial Public Class ventas
                                 ' 3 the lottery id and 4 the lottery name.
                                 ' With fewer parts the index fails and the Catch below shows the
                                 ' error.
-                                Dim recortado() As String = b.Name.ToString.Split("+")
+                                Dim recortado() As String = b.Name.Split("+")
 
                                 ' This is a string comparison, so it orders times correctly only
                                 ' while both sides are zero-padded 24-hour "HH:mm". A draw whose
@@ -38,7 +38,7 @@ Partial Public Class ventas
                                     premio = Principal.listPremios.FirstOrDefault(Function(pr) pr.nombre = loteria.premios)
                                     If BunifuCheckbox1.Checked Then
                                         'si esta marcado sera jugada de tripleta
-                                        If verificarNumerosJugados(recortado(3), recortado(4).ToString) Then
+                                        If verificarNumerosJugados(recortado(3), recortado(4)) Then
 
 
 
@@ -62,7 +62,6 @@ Partial Public Class ventas
                                                 For Each x1 As Control In ListSignos.FlowLayoutPanel1.Controls
                                                     If TypeOf x1 Is CheckBox Then
                                                         Dim c As CheckBox = CType(x1, CheckBox)
-                                                        Dim check As Boolean = False
                                                         If c.Checked Then
 
                                                             agregarFila(recortado(3), recortado(4), ani.id.ToString, txtNumero.Text, ani.nombre.ToString, recortado(0), recortado(2), recortado(1), CDec(txtMonto.Text.ToString).ToString("N" & My.Settings.decimales.ToString), c.Text, c.Name, premio.premio_aproximacion, premio.premio_terminal)

@@ -14,7 +14,6 @@ Partial Public Class ventas
     Private Sub guardar()
 
         Dim existe As Boolean
-        Dim pos
         Dim JSONStringTicket As String
         Dim postData() As Byte
 
@@ -22,7 +21,6 @@ Partial Public Class ventas
             Try
 
                 existe = False
-                pos = Nothing
 
                 Dim ItemsLst As New ArrayList()
                 Dim DetTicket As New ArrayList()
@@ -36,11 +34,11 @@ Partial Public Class ventas
                 ' column 2 and leave numeros unset.
                 If BunifuCheckbox1.Checked Then
 
-                    For i As Integer = 0 To Me.BunifuCustomDataGrid1.Rows.Count - 1 Step +1
+                    For i As Integer = 0 To Me.BunifuCustomDataGrid1.Rows.Count - 1
 
                         Dim detTrip As New DetalleTicketsDB
                         detTrip.loterias_id = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(0).Value.ToString())
-                        detTrip.animalitos_id = CInt("0")
+                        detTrip.animalitos_id = 0
                         detTrip.numeros = Me.BunifuCustomDataGrid1.Rows(i).Cells(3).Value.ToString()
                         detTrip.sorteos_id = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(5).Value.ToString())
                         ' Rounds the amount to My.Settings.decimales places through a fixed-point
@@ -53,19 +51,19 @@ Partial Public Class ventas
                         If Me.BunifuCustomDataGrid1.Rows(i).Cells(11).Value <> "(NULL)" Then
                             detTrip.signo_id = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(11).Value)
                         Else
-                            detTrip.signo_id = CInt("0")
+                            detTrip.signo_id = 0
                         End If
 
                         If Me.BunifuCustomDataGrid1.Rows(i).Cells(12).Value <> "(NULL)" Then
                             detTrip.aproximacion = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(12).Value)
                         Else
-                            detTrip.aproximacion = CInt("0")
+                            detTrip.aproximacion = 0
                         End If
 
                         If Me.BunifuCustomDataGrid1.Rows(i).Cells(13).Value <> "(NULL)" Then
                             detTrip.terminal = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(13).Value)
                         Else
-                            detTrip.terminal = CInt("0")
+                            detTrip.terminal = 0
                         End If
 
                         DetTicket.Add(detTrip)
@@ -74,7 +72,7 @@ Partial Public Class ventas
 
                 Else
 
-                    For i As Integer = 0 To Me.BunifuCustomDataGrid1.Rows.Count - 1 Step +1
+                    For i As Integer = 0 To Me.BunifuCustomDataGrid1.Rows.Count - 1
                         Dim detItem As New DetalleTicketsDB
                         detItem.loterias_id = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(0).Value.ToString())
                         detItem.animalitos_id = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(2).Value.ToString())
@@ -85,19 +83,19 @@ Partial Public Class ventas
                         If Me.BunifuCustomDataGrid1.Rows(i).Cells(11).Value <> "(NULL)" Then
                             detItem.signo_id = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(11).Value)
                         Else
-                            detItem.signo_id = CInt("0")
+                            detItem.signo_id = 0
                         End If
 
                         If Me.BunifuCustomDataGrid1.Rows(i).Cells(12).Value <> "(NULL)" Then
                             detItem.aproximacion = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(12).Value)
                         Else
-                            detItem.aproximacion = CInt("0")
+                            detItem.aproximacion = 0
                         End If
 
                         If Me.BunifuCustomDataGrid1.Rows(i).Cells(13).Value <> "(NULL)" Then
                             detItem.terminal = CInt(Me.BunifuCustomDataGrid1.Rows(i).Cells(13).Value)
                         Else
-                            detItem.terminal = CInt("0")
+                            detItem.terminal = 0
                         End If
 
                         DetTicket.Add(detItem)
@@ -167,13 +165,13 @@ Partial Public Class ventas
                     If BunifuCheckbox3.Checked Then
                         ticket.dolar = 1
                     Else
-                        ticket.dolar = CInt("0")
+                        ticket.dolar = 0
                     End If
 
                     If BunifuCheckbox1.Checked Then
                         ticket.tripleta = 1
                     Else
-                        ticket.tripleta = CInt("0")
+                        ticket.tripleta = 0
                     End If
 
                     ticket.tasa = CDec(txtTasa.Text)

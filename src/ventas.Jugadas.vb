@@ -53,8 +53,7 @@ Partial Public Class ventas
 
 
     Private Sub btn_Click(sender As Object, e As EventArgs)
-        Dim boton As New Bunifu.Framework.UI.BunifuFlatButton
-        boton = Convert.ChangeType(sender, sender.GetType)
+        Dim boton = DirectCast(sender, Bunifu.Framework.UI.BunifuFlatButton)
 
         ' The button's Normalcolor serves as its selected state: DarkCyan and Gray are the two
         ' toggled looks.

@@ -11,7 +11,6 @@ Partial Public Class ventas
 
             Dim fd As New Font("Arial", 8)
             Dim FontBold As New Font("Arial", 8, FontStyle.Bold)
-            Dim Fonts As New Font("Arial", 7)
 
             ' These locals shadow the serial and sw class fields, so printing never changes those
             ' fields.
@@ -80,8 +79,8 @@ Partial Public Class ventas
                         signo = "-" & item("sig").ToString.Substring(0, 3)
                     Else
                         signo = item("nomb").ToString
-                        If signo.ToString.Length > 4 Then
-                            signo = "-" & signo.ToString.Substring(0, 4)
+                        If signo.Length > 4 Then
+                            signo = "-" & signo.Substring(0, 4)
                         Else
                             signo = "-" & signo
                         End If
@@ -135,8 +134,8 @@ Partial Public Class ventas
                         signo = "-" & item("sig").ToString.Substring(0, 3)
                     Else
                         signo = item("nomb").ToString
-                        If signo.ToString.Length > 4 Then
-                            signo = "-" & signo.ToString.Substring(0, 4)
+                        If signo.Length > 4 Then
+                            signo = "-" & signo.Substring(0, 4)
                         Else
                             signo = "-" & signo
                         End If
@@ -203,7 +202,6 @@ Partial Public Class ventas
             End If
             fd.Dispose()
             FontBold.Dispose()
-            Fonts.Dispose()
 
         Catch ex As MySqlException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
@@ -247,7 +245,6 @@ Partial Public Class ventas
 
             Dim fd As New Font("Arial", 10)
             Dim FontBold As New Font("Arial", 10, FontStyle.Bold)
-            Dim Fonts As New Font("Arial", 10)
 
             ' Parameters and configuration are read from the first row only.
             e.Graphics.DrawString(verParam.Tables(0).Rows(0).Item("encabezado").ToString, FontBold, Brushes.Black, 1, 1)
@@ -299,8 +296,8 @@ Partial Public Class ventas
                 Else
 
                     signo = fila("nomb").ToString
-                    If signo.ToString.Length > 4 Then
-                        signo = "-" & signo.ToString.Substring(0, 4)
+                    If signo.Length > 4 Then
+                        signo = "-" & signo.Substring(0, 4)
                     Else
                         signo = "-" & signo
                     End If
@@ -354,7 +351,6 @@ Partial Public Class ventas
             End If
             fd.Dispose()
             FontBold.Dispose()
-            Fonts.Dispose()
 
         Catch ex As MySqlException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")

@@ -10,19 +10,15 @@ Partial Public Class ventas
     Private Sub PrintDocument2_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
         Try
             Dim respose = ApiService.getTicket(idTicket, 1)
-            Dim imprime As Boolean
             Dim letra8 As New Font("Arial", 8)
             Dim letra8N As New Font("Arial", 8, FontStyle.Bold)
-            Dim letra7 As New Font("Arial", 7)
             Dim sale As Boolean = False
             Dim consultaLoteria As New LoteriasDB
             Dim idSorteoActual As Integer = 0
             Dim nombreSorteoActual As String = ""
-            Dim stextoSorteos As String = ""
             Dim contador As Integer = 0
             Dim totalVenta As Decimal = 0
             Dim contadorCorte As Boolean = False
-            Dim salto As Integer = 0
             Dim altura As Integer = 42
             Dim esDolar As Boolean = False
             Dim tasaDolar As Decimal = 0.0
@@ -78,7 +74,6 @@ Partial Public Class ventas
                         contador = 0
 
                         contadorCorte = True
-                        stextoSorteos = dato("sorteo").ToString()
                         nombreSorteoActual = dato("mostrar").ToString()
                     End If
 
@@ -148,7 +143,6 @@ Partial Public Class ventas
                         contador = 0
 
                         contadorCorte = True
-                        stextoSorteos = dato("sorteo").ToString()
                         nombreSorteoActual = dato("mostrar").ToString()
                     End If
 
@@ -245,7 +239,6 @@ Partial Public Class ventas
             End If
             letra8.Dispose()
             letra8N.Dispose()
-            letra7.Dispose()
 
         Catch ex As MySql.Data.MySqlClient.MySqlException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Mensaje del Sistema")
@@ -337,7 +330,7 @@ Partial Public Class ventas
         Dim desde = DateTime.Today
         Dim posicionInicial = -1
 
-        Dim sorteoActual As New SorteosDB
+        Dim sorteoActual As SorteosDB
         Dim i = 0
 
         For i = 0 To index - 1
