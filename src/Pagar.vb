@@ -290,7 +290,7 @@ Public Class Pagar
         End If
 
         ' Only digits and backspace reach the box; every other typed key is swallowed.
-        If Char.IsDigit(e.KeyChar) OrElse e.KeyChar = ChrW(8) Then
+        If Char.IsDigit(e.KeyChar) OrElse e.KeyChar = ChrW(Keys.Back) Then
 
         Else
             e.Handled = True

@@ -115,13 +115,13 @@ Public Class login
     End Sub
 
     Private Sub BunifuMetroTextbox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles BunifuMetroTextbox1.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Me.BunifuMetroTextbox2.Focus()
         End If
     End Sub
 
     Private Sub BunifuMetroTextbox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles BunifuMetroTextbox2.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             ' Enter in the password box runs the same login as the login button.
             If ExisteUsuario(BunifuMetroTextbox1.Text, BunifuMetroTextbox2.Text) Then
                 Me.Hide()

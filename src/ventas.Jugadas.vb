@@ -75,7 +75,7 @@ Partial Public Class ventas
     End Sub
     Private Sub BunifuMaterialTextbox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNumero.KeyPress
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             If txtNumero.Text <> "" And IsNumeric(txtNumero.Text) And BunifuCheckbox1.Checked = False Then
 
                 ' A single digit gets a leading zero, so "5" becomes "05". "0" is left as it is.
@@ -104,8 +104,8 @@ Partial Public Class ventas
             End If
         End If
 
-        ' Chr(43) is '+'. It triggers generarSerial, and Handled keeps the '+' out of the box.
-        If e.KeyChar = Chr(43) Then
+        ' '+' triggers generarSerial, and Handled keeps it out of the box.
+        If e.KeyChar = "+"c Then
             generarSerial()
             txtNumero.Focus()
             e.Handled = True
@@ -182,14 +182,14 @@ Partial Public Class ventas
 
         ' The first key other than Enter empties the box, so typing replaces the old amount. The
         ' key itself is not handled and still lands in the empty box.
-        If sw = False And e.KeyChar <> Chr(13) Then
+        If sw = False And e.KeyChar <> ChrW(Keys.Enter) Then
             txtMonto.Text = ""
             sw = True
 
         End If
 
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             If txtMonto.Text <> "" And IsNumeric(txtMonto.Text) = True Then
 
 
@@ -205,7 +205,7 @@ Partial Public Class ventas
 
         End If
 
-        If e.KeyChar = Chr(43) Then
+        If e.KeyChar = "+"c Then
             generarSerial()
             e.Handled = True
         End If

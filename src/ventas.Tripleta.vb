@@ -7,7 +7,7 @@ Partial Public Class ventas
 
 
         If Not BunifuCheckbox1.Checked Then
-            MsgBox("No puede desactivar el modo tripleta", 48, "Mensaje del Sistemas")
+            MsgBox("No puede desactivar el modo tripleta", MsgBoxStyle.Exclamation, "Mensaje del Sistemas")
             ' Setting Checked back raises OnChange again, but Checked is then True, so no second
             ' message appears.
             BunifuCheckbox1.Checked = True
@@ -42,7 +42,7 @@ Partial Public Class ventas
 
             If letraNumero = "" Or arr.Length <> 3 Or Not letraNumero.All(AddressOf Char.IsDigit) Then
 
-                MsgBox("El formato es incorrecto, debe contener 3 numeros" & vbCrLf & "Ejemplo: '00,01,02' ", 48)
+                MsgBox("El formato es incorrecto, debe contener 3 numeros" & vbCrLf & "Ejemplo: '00,01,02' ", MsgBoxStyle.Exclamation)
                 txtNumeroTripleta.Focus()
 
                 Exit Sub
@@ -57,7 +57,7 @@ Partial Public Class ventas
 
             If numerosRepetidos.Any Then
 
-                MsgBox("Hay valores repetidos en los numeros seleccionados", 48)
+                MsgBox("Hay valores repetidos en los numeros seleccionados", MsgBoxStyle.Exclamation)
                 Exit Sub
 
             End If
