@@ -1,7 +1,7 @@
 Public Class Pagar
 
     ''' <summary>
-    ''' Id of the ticket to pay. buscarTiket sets it from every returned row, so it holds the last
+    ''' Id of the ticket to pay. buscarTicket sets it from every returned row, so it holds the last
     ''' row's value, and pagarPremio sends it as is.
     ''' </summary>
     Private idTicket As Integer
@@ -10,10 +10,10 @@ Public Class Pagar
     End Sub
 
     Private Sub BunifuImageButton1_Click(sender As Object, e As EventArgs) Handles BunifuImageButton1.Click
-        buscarTiket()
+        buscarTicket()
     End Sub
 
-    Private Sub buscarTiket()
+    Private Sub buscarTicket()
 
         Try
             ' Cleared first so lines from the previously searched ticket never mix with this one.
@@ -285,7 +285,7 @@ Public Class Pagar
 
         ' Enter runs the search. The digit check below would mark it handled anyway.
         If e.KeyChar = ChrW(Keys.Enter) Then
-            buscarTiket()
+            buscarTicket()
             e.Handled = True
         End If
 

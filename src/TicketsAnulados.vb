@@ -15,10 +15,10 @@ Public Class TicketsAnulados
                 allOpt.nombre = "Todos"
                 all.Add(allOpt)
                 For Each x As Object In RPTloterias
-                    Dim i As New LoteriasDB
-                    i.id = x("id")
-                    i.nombre = x("nombre")
-                    all.Add(i)
+                    Dim loteria As New LoteriasDB
+                    loteria.id = x("id")
+                    loteria.nombre = x("nombre")
+                    all.Add(loteria)
                 Next
                 listLoterias.DataSource = all
                 listLoterias.DisplayMember = "nombre"
@@ -38,13 +38,13 @@ Public Class TicketsAnulados
             BunifuCustomDataGrid1.Rows.Clear()
             Dim totalTrs As Decimal
             Dim totalTrsD As Decimal
-            Dim rptTickes As Object = Nothing
-            rptTickes = ApiService.rptTicketsAnulados(CInt(listLoterias.SelectedValue), CInt(listSorteos.SelectedValue), BunifuDatepicker1.Value.ToString("yyyy-MM-dd"))
-            If Not rptTickes Is Nothing Then
+            Dim rptTickets As Object = Nothing
+            rptTickets = ApiService.rptTicketsAnulados(CInt(listLoterias.SelectedValue), CInt(listSorteos.SelectedValue), BunifuDatepicker1.Value.ToString("yyyy-MM-dd"))
+            If Not rptTickets Is Nothing Then
                 ' An empty msg means success; any other text is shown as no results.
-                If rptTickes("msg") = "" Then
+                If rptTickets("msg") = "" Then
                     Dim est As String = ""
-                    For Each row In rptTickes("data")
+                    For Each row In rptTickets("data")
                         Dim estatus As String = ""
                         If est <> row("id").ToString() Then
                             ' Status codes from the report; any unlisted code shows as "No
@@ -90,28 +90,28 @@ Public Class TicketsAnulados
         End Try
     End Sub
 
-    Private Sub loterias_onItemSelected(sender As Object, e As EventArgs) Handles listLoterias.SelectedIndexChanged
+    Private Sub listLoterias_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listLoterias.SelectedIndexChanged
         Try
             Cursor.Current = Cursors.WaitCursor
             ' Binding the list can raise SelectedIndexChanged before ValueMember is set, while
             ' SelectedValue is still the LoteriasDB object; this check skips those calls.
             If IsNumeric(listLoterias.SelectedValue) Then
-                Dim sort As Object
+                Dim sorteos As Object
                 ' Draws are fetched with idUserAdmin, while lotteries use idUsuario.
-                sort = ApiService.getSorteosActivos(CInt(listLoterias.SelectedValue), login.idUserAdmin)
-                If Not sort Is Nothing Then
-                    Dim allSoteos As New List(Of SorteosDB)
+                sorteos = ApiService.getSorteosActivos(CInt(listLoterias.SelectedValue), login.idUserAdmin)
+                If Not sorteos Is Nothing Then
+                    Dim allSorteos As New List(Of SorteosDB)
                     Dim allSort As New SorteosDB
                     allSort.id = 0
                     allSort.mostrar = "Todos"
-                    allSoteos.Add(allSort)
-                    For Each row In sort
+                    allSorteos.Add(allSort)
+                    For Each row In sorteos
                         Dim s As New SorteosDB
                         s.id = row("id")
                         s.mostrar = row("mostrar")
-                        allSoteos.Add(s)
+                        allSorteos.Add(s)
                     Next
-                    listSorteos.DataSource = allSoteos
+                    listSorteos.DataSource = allSorteos
                     listSorteos.DisplayMember = "mostrar"
                     listSorteos.ValueMember = "id"
                 Else

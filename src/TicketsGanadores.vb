@@ -7,7 +7,7 @@ Public Class TicketsGanadores
     Private Sub BunifuImageButton2_Click(sender As Object, e As EventArgs) Handles BunifuImageButton2.Click
         Me.Close()
     End Sub
-    Private Sub loterias_onItemSelected(sender As Object, e As EventArgs) Handles listLoterias.SelectedIndexChanged
+    Private Sub listLoterias_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listLoterias.SelectedIndexChanged
         Dim sorteos
         Try
             Cursor.Current = Cursors.WaitCursor
@@ -18,20 +18,20 @@ Public Class TicketsGanadores
                 sorteos = ApiService.getSorteosActivos(listLoterias.SelectedValue, login.idUserAdmin)
                 If sorteos IsNot Nothing Then
 
-                    Dim storesList As New List(Of SorteosDB)
-                    Dim dummyStore1 As New SorteosDB
-                    dummyStore1.id = 0
-                    dummyStore1.mostrar = "Todos"
-                    storesList.Add(dummyStore1)
-                    For Each store In sorteos
-                        Dim dummyStore As New SorteosDB
-                        dummyStore.id = store("id")
-                        dummyStore.mostrar = store("mostrar")
-                        storesList.Add(dummyStore)
+                    Dim lista As New List(Of SorteosDB)
+                    Dim todos As New SorteosDB
+                    todos.id = 0
+                    todos.mostrar = "Todos"
+                    lista.Add(todos)
+                    For Each fila In sorteos
+                        Dim sorteo As New SorteosDB
+                        sorteo.id = fila("id")
+                        sorteo.mostrar = fila("mostrar")
+                        lista.Add(sorteo)
                     Next
                     ' DataSource is set before DisplayMember and ValueMember, which is the order
                     ' the numeric check above relies on.
-                    listSorteos.DataSource = storesList
+                    listSorteos.DataSource = lista
                     listSorteos.DisplayMember = "mostrar"
                     listSorteos.ValueMember = "id"
 
@@ -54,18 +54,18 @@ Public Class TicketsGanadores
             loterias = ApiService.getLoteriasActivasByUser(login.idUsuario)
             If loterias IsNot Nothing Then
 
-                Dim storesList As New List(Of LoteriasDB)
-                Dim dummyStore1 As New LoteriasDB
-                dummyStore1.id = 0
-                dummyStore1.nombre = "Todos"
-                storesList.Add(dummyStore1)
-                For Each store In loterias
-                    Dim dummyStore As New LoteriasDB
-                    dummyStore.id = store("id")
-                    dummyStore.nombre = store("nombre")
-                    storesList.Add(dummyStore)
+                Dim lista As New List(Of LoteriasDB)
+                Dim todos As New LoteriasDB
+                todos.id = 0
+                todos.nombre = "Todos"
+                lista.Add(todos)
+                For Each fila In loterias
+                    Dim loteria As New LoteriasDB
+                    loteria.id = fila("id")
+                    loteria.nombre = fila("nombre")
+                    lista.Add(loteria)
                 Next
-                listLoterias.DataSource = storesList
+                listLoterias.DataSource = lista
                 listLoterias.DisplayMember = "nombre"
                 listLoterias.ValueMember = "id"
             End If

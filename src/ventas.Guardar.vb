@@ -117,16 +117,16 @@ Partial Public Class ventas
                 End If
 
                 Dim js As New JavaScriptSerializer
-                Dim testApi = js.Deserialize(Of Object)(getRes)
+                Dim respuestaCupo = js.Deserialize(Of Object)(getRes)
 
 
                 ' A non-empty "msg" means at least one line exceeds its limit. "datos" then lists
                 ' the rejected lines, nothing is saved, and they are shown in the Actualizar
                 ' dialog.
-                If testApi("msg") <> "" Then
+                If respuestaCupo("msg") <> "" Then
                     existe = True
 
-                    For Each itemJson As Object In testApi("datos")
+                    For Each itemJson As Object In respuestaCupo("datos")
 
                         If Not BunifuCheckbox1.Checked Then
                             ' The amount in the next column is the amount divided by the exchange

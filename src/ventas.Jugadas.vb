@@ -73,7 +73,7 @@ Partial Public Class ventas
     Private Sub Panel1_Paint(sender As Object, e As PaintEventArgs) Handles Panel1.Paint
 
     End Sub
-    Private Sub BunifuMaterialTextbox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNumero.KeyPress
+    Private Sub txtNumero_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNumero.KeyPress
 
         If e.KeyChar = ChrW(Keys.Enter) Then
             If txtNumero.Text <> "" And IsNumeric(txtNumero.Text) And BunifuCheckbox1.Checked = False Then
@@ -178,7 +178,7 @@ Partial Public Class ventas
         ' Une los números formateados con comas
         Return String.Join(",", numerosFormateados)
     End Function
-    Private Sub BunifuMaterialTextbox3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtMonto.KeyPress
+    Private Sub txtMonto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtMonto.KeyPress
 
         ' The first key other than Enter empties the box, so typing replaces the old amount. The
         ' key itself is not handled and still lands in the empty box.

@@ -12,11 +12,10 @@ Partial Public Class ventas
             Dim fd As New Font("Arial", 8)
             Dim FontBold As New Font("Arial", 8, FontStyle.Bold)
 
-            ' These locals shadow the serial and sw class fields, so printing never changes those
-            ' fields.
-            Dim serial As Boolean = False
+            ' This local sw shadows the class field, so printing never changes it.
+            Dim encabezadoImpreso As Boolean = False
             Dim loteri As New LoteriasDB
-            Dim lot As Integer = 0
+            Dim idSorteoActual As Integer = 0
             Dim detl As Integer = 0
             Dim sumtotal As Decimal = 0
             Dim sw As Boolean = False
@@ -33,14 +32,14 @@ Partial Public Class ventas
 
                 fecha = item("created_at")
 
-                If serial = False Then
+                If encabezadoImpreso = False Then
                     e.Graphics.DrawString(Principal.ListParametros.encabezado.ToString, FontBold, Brushes.Black, New Rectangle(1, 1, 200, 20))
                     e.Graphics.DrawString("Ticket Nº: " & item("ticket").ToString, fd, Brushes.Black, New Rectangle(1, 14, 200, 20))
                     ticket = item("ticket").ToString
                     e.Graphics.DrawString("Serial Nº: " & item("serial").ToString, fd, Brushes.Black, New Rectangle(1, 25, 200, 20))
                     numserie = item("serial").ToString
                     e.Graphics.DrawString("=============================", fd, Brushes.Black, New Rectangle(1, 34, 200, 20))
-                    serial = True
+                    encabezadoImpreso = True
                 End If
 
 
@@ -49,12 +48,12 @@ Partial Public Class ventas
                     ' A new heading is printed whenever sorteos_id changes, so rows of one draw
                     ' must arrive together. If the previous line holds only a left-column bet
                     ' (detl = 1), y advances first so the heading does not overwrite it.
-                    If CDec(item("sorteos_id")) <> lot Then
+                    If CDec(item("sorteos_id")) <> idSorteoActual Then
                         If detl = 1 And sw = True Then
                             y += 13
                         End If
                         e.Graphics.DrawString(item("agencia").ToString & " " & item("mostrar").ToString, FontBold, Brushes.Black, New Rectangle(25, y, 200, 20))
-                        lot = item("sorteos_id")
+                        idSorteoActual = item("sorteos_id")
                         y += 13
 
                         detl = 0
@@ -108,12 +107,12 @@ Partial Public Class ventas
                     dolar = True
                     tasa = item("tasa")
 
-                    If CDec(item("sorteos_id")) <> lot Then
+                    If CDec(item("sorteos_id")) <> idSorteoActual Then
                         If detl = 1 And sw = True Then
                             y += 13
                         End If
                         e.Graphics.DrawString(item("agencia").ToString & " " & item("mostrar").ToString, FontBold, Brushes.Black, New Rectangle(25, y, 200, 20))
-                        lot = item("sorteos_id")
+                        idSorteoActual = item("sorteos_id")
                         y += 13
 
                         detl = 0
@@ -254,7 +253,7 @@ Partial Public Class ventas
 
 
             Dim y As Integer = 64
-            Dim lot As Integer = 0
+            Dim idSorteoActual As Integer = 0
             Dim detl As Integer = 0
             Dim sumtotal As Decimal = 0
 
@@ -264,12 +263,12 @@ Partial Public Class ventas
             For Each fila As DataRow In verTk.Tables(0).Rows
                 fecha = fila("created_at")
 
-                If fila("sorteos_id") <> lot Then
+                If fila("sorteos_id") <> idSorteoActual Then
                     If detl = 1 And sw = True Then
                         y += 17
                     End If
                     e.Graphics.DrawString(fila("agencia").ToString & " " & fila("mostrar").ToString, FontBold, Brushes.Black, 1, y)
-                    lot = fila("sorteos_id")
+                    idSorteoActual = fila("sorteos_id")
                     y += 17
                     detl = 0
                     sw = True
@@ -492,11 +491,11 @@ Partial Public Class ventas
         ' example, "25" gives "025" through "925", which is ten bets, all with the amount in
         ' txtMonto.
         If txtNumero.Text.Trim.Length = 2 And Not txtMonto.Text = "" Then
-            Dim i = txtNumero.Text
+            Dim numero = txtNumero.Text
 
             For s As Integer = 0 To 9
 
-                txtNumero.Text = s & i
+                txtNumero.Text = s & numero
                 agregar()
 
             Next

@@ -9,10 +9,10 @@ Partial Public Class ventas
 
     Private Sub PrintDocument2_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
         Try
-            Dim respose = ApiService.getTicket(idTicket, 1)
+            Dim respuesta = ApiService.getTicket(idTicket, 1)
             Dim letra8 As New Font("Arial", 8)
             Dim letra8N As New Font("Arial", 8, FontStyle.Bold)
-            Dim sale As Boolean = False
+            Dim encabezadoImpreso As Boolean = False
             Dim consultaLoteria As New LoteriasDB
             Dim idSorteoActual As Integer = 0
             Dim nombreSorteoActual As String = ""
@@ -27,14 +27,14 @@ Partial Public Class ventas
 
             ' The header is drawn only on the first row. With no rows, the closing lines and a
             ' zero total still print, but no header does.
-            For Each dato In respose
-                If sale = False Then
+            For Each dato In respuesta
+                If encabezadoImpreso = False Then
                     e.Graphics.DrawString(Principal.ListParametros.encabezado, letra8N, Brushes.Black, New Rectangle(1, 1, 200, 20))
                     e.Graphics.DrawString("Ticket Nº: " + dato("ticket").ToString, letra8, Brushes.Black, New Rectangle(1, 14, 200, 20))
                     e.Graphics.DrawString("TRIPLETA", letra8N, Brushes.Black, New Rectangle(100, 14, 200, 20))
                     e.Graphics.DrawString("Serial Nº: " + dato("serial").ToString, letra8, Brushes.Black, New Rectangle(1, 25, 200, 20))
                     e.Graphics.DrawString("=============================", letra8, Brushes.Black, New Rectangle(1, 34, 200, 20))
-                    sale = True
+                    encabezadoImpreso = True
                 End If
 
                 If Not CBool(dato("dolar")) Then
@@ -234,8 +234,8 @@ Partial Public Class ventas
             If configura.msg = 1 Then
 
                 MsgBox("Ticket Guardado Correctamente" + vbCr +
-                   "Ticket Nº: " + respose(0)("ticket").ToString + vbCr +
-                   "Serial: " + respose(0)("serial").ToString, MsgBoxStyle.Information, "Mensaje del Sistema")
+                   "Ticket Nº: " + respuesta(0)("ticket").ToString + vbCr +
+                   "Serial: " + respuesta(0)("serial").ToString, MsgBoxStyle.Information, "Mensaje del Sistema")
             End If
             letra8.Dispose()
             letra8N.Dispose()
@@ -347,14 +347,14 @@ Partial Public Class ventas
         ' position 5: (5 + 10) Mod 12 = 3. Since 3 < 5 it wrapped, so the date moves to tomorrow.
         ' If the list is empty, posicionInicial stays -1 and this point is never reached.
         Dim sumar = posicionInicial + 10
-        Dim tratos = sumar Mod index
+        Dim posicionFinal = sumar Mod index
 
 
-        If tratos < posicionInicial Then
+        If posicionFinal < posicionInicial Then
             desde = desde.AddDays(1)
         End If
 
-        sorteoActual = lst(tratos)
+        sorteoActual = lst(posicionFinal)
 
         Return sorteoActual.mostrar + " - " + desde.ToShortDateString
 
